@@ -17,7 +17,6 @@ Public Class Form1Tests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        form.Timer1.Stop()
         form.Dispose()
         Directory.SetCurrentDirectory(startFolder)
         Directory.Delete(folder, True)
