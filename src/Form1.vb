@@ -32,38 +32,38 @@ Public Class Form1
                 ' cutoff and is kept, while one written 8 days ago is deleted.
                 Case "一週間"
                     '1週間前かどうか
-                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-7).ToString("yyyy/MM/dd") Then
+                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-7).ToString("yyyy/MM/dd") And txtJogai.Text <> System.IO.Path.GetFileName(f) Then
                         File.Delete(f)
                     End If
 
                 Case "二週間"
                     '2週間前かどうか
-                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-14).ToString("yyyy/MM/dd") Then
+                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-14).ToString("yyyy/MM/dd") And txtJogai.Text <> System.IO.Path.GetFileName(f) Then
                         File.Delete(f)
                     End If
 
                 ' Months and years are fixed day counts: 30, 90, 180 and 365.
                 Case "一ヶ月"
                     '1ヶ月前かどうか
-                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-30).ToString("yyyy/MM/dd") Then
+                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-30).ToString("yyyy/MM/dd") And txtJogai.Text <> System.IO.Path.GetFileName(f) Then
                         File.Delete(f)
                     End If
 
                 Case "三ヶ月"
                     '3ヶ月前かどうか
-                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-90).ToString("yyyy/MM/dd") Then
+                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-90).ToString("yyyy/MM/dd") And txtJogai.Text <> System.IO.Path.GetFileName(f) Then
                         File.Delete(f)
                     End If
 
                 Case "半年"
                     '半年前かどうか
-                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-180).ToString("yyyy/MM/dd") Then
+                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-180).ToString("yyyy/MM/dd") And txtJogai.Text <> System.IO.Path.GetFileName(f) Then
                         File.Delete(f)
                     End If
 
                 Case "一年"
                     '1年前かどうか
-                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-365).ToString("yyyy/MM/dd") Then
+                    If File.GetLastWriteTime(f).ToString("yyyy/MM/dd") < Today.AddDays(-365).ToString("yyyy/MM/dd") And txtJogai.Text <> System.IO.Path.GetFileName(f) Then
                         File.Delete(f)
                     End If
 

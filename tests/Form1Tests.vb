@@ -86,6 +86,7 @@ Public Class Form1Tests
     <InlineData("一週間", "week.log", 8, False)>
     <InlineData("一日", "today.log", 0, True)>
     <InlineData("一日", "psyslog.log", 5, True)>
+    <InlineData("一週間", "psyslog.log", 8, True)>
     <InlineData("一日", "old.txt", 5, True)>
     <InlineData("二日", "old.log", 5, True)>
     Public Sub DoneFollowsTheDeletionRules(period As String, name As String, daysAgo As Integer, kept As Boolean)
